@@ -43,6 +43,9 @@ Public Class Form2
         ProgressBar2.Hide() '現在のファイルのプログレスバーを非表示にする
         ProgressBar3.Hide() '現在のデータストリームのプログレスバーを非表示にする
         ProgressBar4.Hide() '書き込みのプログレスバーを非表示にする
+        ' MainProcess sets label texts from its own thread, and each change would lay the form out
+        ' there while this thread paints it. The layout is fixed, so it stays suspended.
+        Me.SuspendLayout()
         th.Start()  'スレッドの開始
     End Sub
 
@@ -788,6 +791,18 @@ NextFile:
             ProgressBar2.Show() '現在のファイルのプログレスバーを表示にする
             ProgressBar3.Show() '現在のデータストリームのプログレスバーを表示にする
             ProgressBar4.Show() '書き込みのプログレスバーを表示にする
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' MainProcess hides and shows this form from its own thread. The window belongs to the thread that
+    ''' created it, so the change is handed to that thread.
+    ''' </summary>
+    Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
+        If InvokeRequired Then
+            Invoke(New Action(Of Boolean)(AddressOf SetVisibleCore), value)
+        Else
+            MyBase.SetVisibleCore(value)
         End If
     End Sub
 
