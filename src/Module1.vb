@@ -182,8 +182,9 @@ Module Module1
                 FileCount1 += 1
             Loop
 
-            ' Form2 runs only when Form3 returns Yes.
-            Dim Form As New Form3 : If Form.ShowDialog = vbYes Then Application.Run(New Form2)
+            ' Form2 runs only when Form3 returns Yes. Form2 is what takes the mutex, so on No there
+            ' is nothing to release.
+            Dim Form As New Form3 : If Form.ShowDialog = vbYes Then Application.Run(New Form2) Else mutexOK = False
         End If
         If mutexOK Then
             mutexObject.ReleaseMutex()

@@ -47,13 +47,15 @@ Friend Module Dialogs
 
     Friend Function Click(ByVal window As Form, ByVal buttonText As String) As Boolean
         For Each Item As Control In window.Controls
-            If TypeOf Item Is Button AndAlso Item.Text = buttonText Then
-                ' Pressed once this idle moment is over, since the press may open a window of its own.
-                window.BeginInvoke(New MethodInvoker(AddressOf CType(Item, Button).PerformClick))
-                Return True
-            End If
+            If TypeOf Item Is Button AndAlso Item.Text = buttonText Then Return Push(CType(Item, Button))
         Next
         Return False
+    End Function
+
+    Friend Function Push(ByVal button As Button) As Boolean
+        ' Pressed once this idle moment is over, since the press may open a window of its own.
+        button.BeginInvoke(New MethodInvoker(AddressOf button.PerformClick))
+        Return True
     End Function
 
     Private Sub OnIdle(ByVal sender As Object, ByVal e As EventArgs)

@@ -21,7 +21,7 @@ End Module
 Friend Module HostRun
     Friend Function Run(ByVal answers As String, ByVal ParamArray arguments() As String) As String()
         Dim Start As New ProcessStartInfo("mono") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Start.Arguments = String.Join(" ", arguments.Select(Function(Argument) "'" & Argument & "'").Prepend("'" & New Uri(GetType(HostRun).Assembly.CodeBase).LocalPath & "'"))
+        Start.Arguments = String.Join(" ", arguments.Select(Function(Argument) "'" & Argument & "'").Prepend("'" & GetType(HostRun).Assembly.Location & "'"))
         Start.EnvironmentVariables("PRODELETER_ANSWERS") = answers
         Using Running As Process = Process.Start(Start)
             If Not Running.WaitForExit(60000) Then Running.Kill()
