@@ -46,6 +46,9 @@ Public Class Form2
         ' MainProcess sets label texts from its own thread, and each change would lay the form out
         ' there while this thread paints it. The layout is fixed, so it stays suspended.
         Me.SuspendLayout()
+        ' MainProcess also fills ResultForm's list from its own thread. The list does not draw until
+        ' Result, which runs on this thread, shows it.
+        ResultForm.TreeView1.BeginUpdate()
         th.Start()  'スレッドの開始
     End Sub
 
@@ -87,6 +90,7 @@ Public Class Form2
             mutexOK = False
         End If
 
+        ResultForm.TreeView1.EndUpdate()
         ResultForm.ShowDialog() 'ResultForm を表示する
     End Sub
 

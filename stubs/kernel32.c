@@ -1,7 +1,9 @@
 /* Stands in for the Windows API functions of kernel32.dll that Form2 declares, over POSIX calls.
  * A handle is a file descriptor and -1 is INVALID_HANDLE_VALUE. Mono passes the file name of
  * CreateFileW (declared Auto) as UTF-8. A file here has one stream: BackupRead shows its data as
- * stream 1 with no name, behind a 20-byte header, and the context holds the position in that. */
+ * stream 1 with no name, behind a 20-byte header. Form2 declares the context as a 32-bit Integer,
+ * too small for a position in a large file, so the position is kept here for each handle and the
+ * context only marks that a walk has begun (0 starts a new one). */
 #include <fcntl.h>
 #include <stdint.h>
 #include <string.h>
@@ -52,6 +54,17 @@ int CloseHandle(intptr_t file)
     return close((int)file) == 0;
 }
 
+static uint64_t positions[65536];
+
+static uint64_t *position_of(intptr_t file, uint32_t *context)
+{
+    uint64_t *position = &positions[file & 0xFFFF];
+    if (*context == 0)
+        *position = 0;
+    *context = 1;
+    return position;
+}
+
 static off_t stream_size(intptr_t file)
 {
     struct stat info;
@@ -60,27 +73,28 @@ static off_t stream_size(intptr_t file)
 
 int BackupRead(intptr_t file, uint8_t *buffer, int count, int *read_count, int abort, int security, uint32_t *context)
 {
-    off_t size = stream_size(file);
-    off_t total = HEADER_SIZE + size;
-    uint32_t header[5] = {1, 0, (uint32_t)size, (uint32_t)((uint64_t)size >> 32), 0};
+    uint64_t size = stream_size(file);
+    uint64_t total = HEADER_SIZE + size;
+    uint32_t header[5] = {1, 0, (uint32_t)size, (uint32_t)(size >> 32), 0};
+    uint64_t *position = position_of(file, context);
     int done = 0;
     *read_count = 0;
     if (abort) {
         *context = 0;
         return 1;
     }
-    while (done < count && *context < total) {
-        if (*context < HEADER_SIZE) {
-            int part = HEADER_SIZE - *context < count - done ? HEADER_SIZE - *context : count - done;
-            memcpy(buffer + done, (uint8_t *)header + *context, part);
+    while (done < count && *position < total) {
+        if (*position < HEADER_SIZE) {
+            int part = HEADER_SIZE - *position < (uint64_t)(count - done) ? HEADER_SIZE - *position : count - done;
+            memcpy(buffer + done, (uint8_t *)header + *position, part);
             done += part;
-            *context += part;
+            *position += part;
         } else {
-            ssize_t part = pread((int)file, buffer + done, count - done, *context - HEADER_SIZE);
+            ssize_t part = pread((int)file, buffer + done, count - done, *position - HEADER_SIZE);
             if (part <= 0)
                 break;
             done += part;
-            *context += part;
+            *position += part;
         }
     }
     *read_count = done;
@@ -90,9 +104,10 @@ int BackupRead(intptr_t file, uint8_t *buffer, int count, int *read_count, int a
 int BackupSeek(intptr_t file, int low, int high, int *seeked_low, int *seeked_high, uint32_t *context)
 {
     uint64_t wanted = ((uint64_t)(uint32_t)high << 32) | (uint32_t)low;
-    uint64_t left = HEADER_SIZE + stream_size(file) - *context;
+    uint64_t *position = position_of(file, context);
+    uint64_t left = HEADER_SIZE + stream_size(file) - *position;
     uint64_t moved = wanted < left ? wanted : left;
-    *context += (uint32_t)moved;
+    *position += moved;
     *seeked_low = (int)(uint32_t)moved;
     *seeked_high = (int)(moved >> 32);
     return moved == wanted;

@@ -20,6 +20,8 @@ Public Class DeletionTests
     Private Shared Function CloseResult(ByVal reported As List(Of String)) As Func(Of Form, Boolean)
         Return Function(Window)
                    If Not TypeOf Window Is Form5 Then Return False
+                   ' A list whose window was made on another thread is never painted here.
+                   If CType(Window, Form5).TreeView1.InvokeRequired Then reported.Add("list window of another thread")
                    For Each Node As TreeNode In CType(Window, Form5).TreeView1.Nodes
                        reported.Add(Node.Text)
                        reported.AddRange(Node.Nodes.Cast(Of TreeNode)().Select(Function(Reason) Reason.Text))
