@@ -43,7 +43,6 @@ Partial Class Form3
         'ListBox1
         '
         Me.ListBox1.HorizontalScrollbar = True
-        Me.ListBox1.ItemHeight = 12
         Me.ListBox1.Location = New System.Drawing.Point(10, 32)
         Me.ListBox1.Name = "ListBox1"
         Me.ListBox1.Size = New System.Drawing.Size(400, 100)
