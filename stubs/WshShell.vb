@@ -18,7 +18,8 @@ Public Class WshShell
             AddHandler Clock.Tick, Sub()
                                        Clock.Stop()
                                        TimedOut = True
-                                       Form.ActiveForm.Close()
+                                       ' The message box is the newest window.
+                                       Application.OpenForms(Application.OpenForms.Count - 1).Close()
                                    End Sub
             Clock.Start()
         End If
