@@ -799,11 +799,11 @@ NextFile:
     End Sub
 
     ''' <summary>
-    ''' MainProcess hides and shows this form from its own thread. The window belongs to the thread that
-    ''' created it, so the change is handed to that thread.
+    ''' MainProcess hides and shows this form from its own thread, th. The window belongs to the thread
+    ''' that created it, so the change is handed to that thread.
     ''' </summary>
     Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
-        If InvokeRequired Then
+        If Thread.CurrentThread Is th Then
             Invoke(New Action(Of Boolean)(AddressOf SetVisibleCore), value)
         Else
             MyBase.SetVisibleCore(value)
