@@ -55,7 +55,7 @@ Public Class DeletionTests
         Dim Listed As New List(Of String), Reported As New List(Of String), Asked As String = ""
         Run("C:\missing-one.txt D:\missing-two.txt", Confirm(Listed, "はい"),
             Function(Window)
-                Asked = Window.Text & "|" & TextOf(Window)
+                Asked = CaptionOf(Window)
                 Return Click(Window, "Cancel")
             End Function,
             CloseResult(Reported))

@@ -34,6 +34,11 @@ Friend Module Dialogs
         Return Function(Window) Click(Window, buttonText)
     End Function
 
+    ''' <summary>The window's title, "|", and its text.</summary>
+    Friend Function CaptionOf(ByVal window As Form) As String
+        Return window.Text & "|" & TextOf(window)
+    End Function
+
     ''' <summary>The text a message box shows, or the prompt and answer of an input box.</summary>
     Friend Function TextOf(ByVal window As Form) As String
         Dim Field As FieldInfo = window.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
@@ -64,7 +69,7 @@ Friend Module Dialogs
             For Index As Integer = Application.OpenForms.Count - 1 To 0 Step -1
                 Dim Window As Form = Application.OpenForms(Index)
                 If Window.Visible AndAlso Not Window.InvokeRequired AndAlso Not Taken.Contains(Window) Then
-                    Dim Caption As String = Window.Text & "|" & TextOf(Window)
+                    Dim Caption As String = CaptionOf(Window)
                     If Steps.Peek()(Window) Then
                         Taken.Add(Window)
                         Seen.Add(Caption)

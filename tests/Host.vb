@@ -8,7 +8,7 @@ Module Host
         Dim Answers As New List(Of Func(Of Form, Boolean))
         For Each ButtonText As String In Split(Environment.GetEnvironmentVariable("PRODELETER_ANSWERS"), "|")
             Answers.Add(Function(Window)
-                            Console.WriteLine(Window.Text & "|" & Replace(Replace(TextOf(Window), vbCr, ""), vbLf, " "))
+                            Console.WriteLine(Replace(Replace(CaptionOf(Window), vbCr, ""), vbLf, " "))
                             Return Click(Window, ButtonText)
                         End Function)
         Next
