@@ -173,7 +173,7 @@ Partial Class Form2
         Me.LinkLabel1.TabIndex = 14
         Me.LinkLabel1.TabStop = True
         Me.LinkLabel1.Text = "詳細を表示しない"
-        Me.LinkLabel1.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.LinkLabel1.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'Form2
         '
