@@ -43,9 +43,6 @@ Public Class Form2
         ProgressBar2.Hide() '現在のファイルのプログレスバーを非表示にする
         ProgressBar3.Hide() '現在のデータストリームのプログレスバーを非表示にする
         ProgressBar4.Hide() '書き込みのプログレスバーを非表示にする
-        ' MainProcess sets label texts from its own thread, and each change would lay the form out
-        ' there while this thread paints it. The layout is fixed, so it stays suspended.
-        Me.SuspendLayout()
         ' MainProcess also fills ResultForm's list from its own thread. The list does not draw until
         ' Result, which runs on this thread, shows it.
         ResultForm.TreeView1.BeginUpdate()
@@ -132,18 +129,22 @@ Public Class Form2
         Dim Percent As Integer = 0
         Dim Answer As Integer
 
-        Label4.Text = "0%"
-        Label5.Text = "0%"
-        Label6.Text = "0%"
-        Label8.Text = "0%"
-        Label2.Text = "現在のファイル"
-        Label3.Text = ""
-        Label7.Text = ""
-        Label9.Text = ""
-        ProgressBar1.Value = 0
-        ProgressBar2.Value = 0
-        ProgressBar3.Value = 0
-        ProgressBar4.Value = 0
+        ' FileDel runs on th. The labels and bars are painted by the form's thread, so every change to
+        ' them is handed to that thread.
+        Me.Invoke(New dg(Sub()
+            Label4.Text = "0%"
+            Label5.Text = "0%"
+            Label6.Text = "0%"
+            Label8.Text = "0%"
+            Label2.Text = "現在のファイル"
+            Label3.Text = ""
+            Label7.Text = ""
+            Label9.Text = ""
+            ProgressBar1.Value = 0
+            ProgressBar2.Value = 0
+            ProgressBar3.Value = 0
+            ProgressBar4.Value = 0
+        End Sub))
 
         Do
             Dim PassNo, PassCount As Integer
@@ -191,10 +192,12 @@ Public Class Form2
                 ' data plus up to 998 named streams.
                 StreamSize = New Long(999) {}
                 StreamSize(1) = Info.Length
-                Label1.Text = "ファイル（ " & FileCount2 & "/" & FileCount1 & " ）"
-                ProgressBar2.Value = 0
-                Label2.Text = Path.GetFileName(File(FileCount2))
-                Label5.Text = "0%"
+                Me.Invoke(New dg(Sub()
+                    Label1.Text = "ファイル（ " & FileCount2 & "/" & FileCount1 & " ）"
+                    ProgressBar2.Value = 0
+                    Label2.Text = Path.GetFileName(File(FileCount2))
+                    Label5.Text = "0%"
+                End Sub))
 
                 'データストリームを調べるためにファイルを開く
                 Do
@@ -313,7 +316,9 @@ Public Class Form2
                 Loop
                 CloseHandle(hRead)
 
-                Label3.Text = "メインデータ（ 1/" & StreamCount & " ）"
+                Me.Invoke(New dg(Sub()
+                    Label3.Text = "メインデータ（ 1/" & StreamCount & " ）"
+                End Sub))
                 SetAttr(File(FileCount2), FileAttribute.Normal)
 
                 'データストリームごとの処理
@@ -388,17 +393,19 @@ Public Class Form2
                     ' Only the main data (stream 1) is overwritten. Named streams are opened and
                     ' closed without writing and go away when the file is deleted.
                     Dim Mode As Integer = 1
-                    If StreamNo > 1 Then
-                        Mode = 0
-                        Label3.Text = "代替データストリーム（ " & StreamNo & "/" & StreamCount & " ）"
-                        Label3.Text &= "（ " & StreamName(StreamNo) & " ）"
-                    End If
-                    Select Case Mode
-                        Case 0
-                            Label7.Text = "通常削除"
-                        Case 1
-                            Label7.Text = "Null（ゼロ）値での上書き（ 1/1 ）"
-                    End Select
+                    Me.Invoke(New dg(Sub()
+                        If StreamNo > 1 Then
+                            Mode = 0
+                            Label3.Text = "代替データストリーム（ " & StreamNo & "/" & StreamCount & " ）"
+                            Label3.Text &= "（ " & StreamName(StreamNo) & " ）"
+                        End If
+                        Select Case Mode
+                            Case 0
+                                Label7.Text = "通常削除"
+                            Case 1
+                                Label7.Text = "Null（ゼロ）値での上書き（ 1/1 ）"
+                        End Select
+                    End Sub))
 
                     If Mode > 0 Then    'Null（ゼロ）値で上書きする
                         PassCount = 1
@@ -408,10 +415,12 @@ Public Class Form2
                             Buffer(Index) = 0
                         Next
                         Dim Message As String = "0000000000000000...　 Null を書き込み中"
-                        Label9.Text = Message
-                        ProgressBar4.Value = 0
-                        Label7.Text = Mid(Label7.Text, 1, Label7.Text.Length - 5) & PassNo & "/" & PassCount & " ）"
-                        Label8.Text = "0%"
+                        Me.Invoke(New dg(Sub()
+                            Label9.Text = Message
+                            ProgressBar4.Value = 0
+                            Label7.Text = Mid(Label7.Text, 1, Label7.Text.Length - 5) & PassNo & "/" & PassCount & " ）"
+                            Label8.Text = "0%"
+                        End Sub))
                         Position = 0
                         ' Full blocks are written only while more than 4096 bytes remain. The
                         ' rest, 1 to 4096 bytes, is written after the loop. For 10000 bytes that
@@ -447,25 +456,27 @@ Public Class Form2
                             If Percent > ProgressBar4.Value Then
                                 ' Values stay below 100 here. A bar reaches 100 only when its step
                                 ' has really finished.
-                                If Percent < 100 Then
-                                    ProgressBar4.Value = Percent
-                                End If
-                                Label8.Text = ProgressBar4.Value & "%"
-                                Percent = CInt(Int(100 / PassCount * (PassNo - 1) + Percent / PassCount))
-                                If Percent < 100 Then
-                                    ProgressBar3.Value = Percent
-                                End If
-                                Label6.Text = ProgressBar3.Value & "%"
-                                Percent = CInt(Int(100 / StreamCount * (StreamNo - 1) + Percent / StreamCount))
-                                If Percent < 100 Then
-                                    ProgressBar2.Value = Percent
-                                End If
-                                Label5.Text = ProgressBar2.Value & "%"
-                                Percent = CInt(Int(100 / FileCount1 * (FileCount2 - 1) + Percent / FileCount1))
-                                If Percent < 100 Then
-                                    ProgressBar1.Value = Percent
-                                End If
-                                Label4.Text = ProgressBar1.Value & "%"
+                                Me.Invoke(New dg(Sub()
+                                    If Percent < 100 Then
+                                        ProgressBar4.Value = Percent
+                                    End If
+                                    Label8.Text = ProgressBar4.Value & "%"
+                                    Percent = CInt(Int(100 / PassCount * (PassNo - 1) + Percent / PassCount))
+                                    If Percent < 100 Then
+                                        ProgressBar3.Value = Percent
+                                    End If
+                                    Label6.Text = ProgressBar3.Value & "%"
+                                    Percent = CInt(Int(100 / StreamCount * (StreamNo - 1) + Percent / StreamCount))
+                                    If Percent < 100 Then
+                                        ProgressBar2.Value = Percent
+                                    End If
+                                    Label5.Text = ProgressBar2.Value & "%"
+                                    Percent = CInt(Int(100 / FileCount1 * (FileCount2 - 1) + Percent / FileCount1))
+                                    If Percent < 100 Then
+                                        ProgressBar1.Value = Percent
+                                    End If
+                                    Label4.Text = ProgressBar1.Value & "%"
+                                End Sub))
                             End If
                         Loop
                         If CancelFlag Then
@@ -478,14 +489,18 @@ Public Class Form2
                         WriteFile(hWrite, Buffer(0), CInt(StreamSize(StreamNo) - Position), WrittenSize, IntPtr.Zero)
                         ' Forces the zeros to disk before the file is truncated and renamed.
                         FlushFileBuffers(hWrite)
-                        ProgressBar4.Value = 100
-                        Label8.Text = "100%"
+                        Me.Invoke(New dg(Sub()
+                            ProgressBar4.Value = 100
+                            Label8.Text = "100%"
+                        End Sub))
                         Thread.Sleep(100)
                         SetFilePointer(hWrite, 0, 0, 0)
                     End If
                     CloseHandle(hWrite)
-                    ProgressBar3.Value = 100
-                    Label6.Text = "100%"
+                    Me.Invoke(New dg(Sub()
+                        ProgressBar3.Value = 100
+                        Label6.Text = "100%"
+                    End Sub))
                     Thread.Sleep(100)
                 Next
 
@@ -742,21 +757,25 @@ Public Class Form2
                     Exit Do
                 Loop
 
-                ProgressBar2.Value = 100
-                Label5.Text = "100%"
-                ' Overall share after whole files. File 3 of 4 gives 75.
-                Percent = CInt(Int(FileCount2 / FileCount1 * 100))
-                If Percent < 100 Then
-                    ProgressBar1.Value = Percent
-                End If
-                Label4.Text = ProgressBar1.Value & "%"
+                Me.Invoke(New dg(Sub()
+                    ProgressBar2.Value = 100
+                    Label5.Text = "100%"
+                    ' Overall share after whole files. File 3 of 4 gives 75.
+                    Percent = CInt(Int(FileCount2 / FileCount1 * 100))
+                    If Percent < 100 Then
+                        ProgressBar1.Value = Percent
+                    End If
+                    Label4.Text = ProgressBar1.Value & "%"
+                End Sub))
                 Thread.Sleep(100)
             End If
 NextFile:
         Loop While FileCount2 <> FileCount1
 
-        ProgressBar1.Value = 100
-        Label4.Text = "100%"
+        Me.Invoke(New dg(Sub()
+            ProgressBar1.Value = 100
+            Label4.Text = "100%"
+        End Sub))
         Thread.Sleep(100)
     End Sub
 
