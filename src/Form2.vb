@@ -25,8 +25,7 @@ Public Class Form2
         Me.Text = "ProDeleter 2 試用版  処理進捗状況"   'フォームのタイトル
 
         'ミューテックスの取得(多重起動防止)
-        mutexObject.WaitOne(0, False)
-        mutexOK = True
+        mutexOK = mutexObject.WaitOne(0, False)
 
         LinkLabel1.Text = "詳細を表示する"
         ' The form opens in the compact view. LinkLabel1_LinkClicked tells the views apart by
@@ -68,7 +67,7 @@ Public Class Form2
         End If
 
         Me.Hide()   'フォームを非表示にする
-        Me.Text = "ProDeleter 2 試用版"  'フォームのタイトル
+        Me.Invoke(New dg(Sub() Me.Text = "ProDeleter 2 試用版"))  'フォームのタイトル
         ' Result runs on the UI thread, which took the mutex in Form2_Load. ReleaseMutex has to be
         ' called by the owning thread, and ShowDialog needs the UI thread too. Invoke blocks until
         ' the result form is closed.
@@ -77,7 +76,7 @@ Public Class Form2
         ' Form2_Closing cancels every close while CloseOK is False, so it has to be set before
         ' Close.
         CloseOK = True  '完了したので, フォームを閉じる許可を与える
-        Me.Close()  'フォームを閉じる=プログラムを終了する
+        Me.Invoke(New dg(AddressOf Close))  'フォームを閉じる=プログラムを終了する
     End Sub
     Private Sub Result()
         If mutexOK Then
@@ -130,8 +129,9 @@ Public Class Form2
         Dim Answer As Integer
 
         ' FileDel runs on th. The labels and bars are painted by the form's thread, so every change to
-        ' them is handed to that thread.
-        Me.Invoke(New dg(Sub()
+        ' them is handed to that thread. th starts in Form2_Load, which Mono raises before the form
+        ' records its thread, when Invoke would run this block here; BeginInvoke always posts it.
+        Me.EndInvoke(Me.BeginInvoke(New dg(Sub()
             Label4.Text = "0%"
             Label5.Text = "0%"
             Label6.Text = "0%"
@@ -144,7 +144,7 @@ Public Class Form2
             ProgressBar2.Value = 0
             ProgressBar3.Value = 0
             ProgressBar4.Value = 0
-        End Sub))
+        End Sub)))
 
         Do
             Dim PassNo, PassCount As Integer
@@ -185,7 +185,7 @@ Public Class Form2
                     UserCancel = True
                 End If
                 MyBase.Show()
-                Activate()
+                Me.Invoke(New dg(AddressOf Activate))
             Else
                 Info = New FileInfo(File(FileCount2))
                 ' Index 0 is unused and slot 1 holds the main data, so the arrays hold the main
@@ -216,19 +216,19 @@ Public Class Form2
                         Answer = CInt(CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "書き込みに必要なアクセス許可がありません。", 0, "ProDeleter 2", 306))
                         If Answer = 4 Then
                             MyBase.Show()
-                            Activate()
+                            Me.Invoke(New dg(AddressOf Activate))
                             Continue Do
                         End If
                         If Answer = -1 Then
                             MyBase.Show()
-                            Activate()
+                            Me.Invoke(New dg(AddressOf Activate))
                             Continue Do
                         End If
                         If Answer = 3 Then
                             UserCancel = True
                         End If
                         MyBase.Show()
-                        Activate()
+                        Me.Invoke(New dg(AddressOf Activate))
                         Dim Node As New TreeNode()
                         Node.Text = FileName
                         ResultForm.TreeView1.Nodes.Add(Node)
@@ -247,13 +247,13 @@ Public Class Form2
                     Answer = CInt(CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "他のアプリケーションが使用中である可能性があります。", 0, "ProDeleter 2", 306))
                     If Answer = 4 Then
                         MyBase.Show()
-                        Activate()
+                        Me.Invoke(New dg(AddressOf Activate))
                     ElseIf Answer <> -1 Then
                         If Answer = 3 Then
                             UserCancel = True
                         End If
                         MyBase.Show()
-                        Activate()
+                        Me.Invoke(New dg(AddressOf Activate))
                         Dim Node As New TreeNode()
                         Node.Text = FileName
                         ResultForm.TreeView1.Nodes.Add(Node)
@@ -263,7 +263,7 @@ Public Class Form2
                         GoTo NextFile
                     Else
                         MyBase.Show()
-                        Activate()
+                        Me.Invoke(New dg(AddressOf Activate))
                     End If
                 Loop
 
@@ -299,7 +299,7 @@ Public Class Form2
                     ' and NameBytes holds 18 - 14 = 4 bytes.
                     If StreamId.dwStreamNameSize > 16 Then
                         NameBytes = New Byte(StreamId.dwStreamNameSize - 15) {}
-                        For Index As Integer = 2 To StreamId.dwStreamNameSize - 14
+                        For Index As Integer = 2 To StreamId.dwStreamNameSize - 13
                             NameBytes(Index - 2) = NameBuffer(Index)
                         Next
                         StreamCount += 1
@@ -339,19 +339,19 @@ Public Class Form2
                             Answer = CInt(CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "ドライブが書き込み禁止です。", 0, "ProDeleter 2", 306))
                             If Answer = 4 Then
                                 MyBase.Show()
-                                Activate()
+                                Me.Invoke(New dg(AddressOf Activate))
                                 Continue Do
                             End If
                             If Answer = -1 Then
                                 MyBase.Show()
-                                Activate()
+                                Me.Invoke(New dg(AddressOf Activate))
                                 Continue Do
                             End If
                             If Answer = 3 Then
                                 UserCancel = True
                             End If
                             MyBase.Show()
-                            Activate()
+                            Me.Invoke(New dg(AddressOf Activate))
                             Dim Node As New TreeNode()
                             Node.Text = FileName
                             ResultForm.TreeView1.Nodes.Add(Node)
@@ -368,19 +368,19 @@ Public Class Form2
                         Answer = CInt(CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "他のアプリケーションが使用中である可能性があります。", 0, "ProDeleter 2", 306))
                         If Answer = 4 Then
                             MyBase.Show()
-                            Activate()
+                            Me.Invoke(New dg(AddressOf Activate))
                             Continue Do
                         End If
                         If Answer = -1 Then
                             MyBase.Show()
-                            Activate()
+                            Me.Invoke(New dg(AddressOf Activate))
                             Continue Do
                         End If
                         If Answer = 3 Then
                             UserCancel = True
                         End If
                         MyBase.Show()
-                        Activate()
+                        Me.Invoke(New dg(AddressOf Activate))
                         Dim FailNode As New TreeNode()
                         FailNode.Text = FileName
                         ResultForm.TreeView1.Nodes.Add(FailNode)
@@ -431,7 +431,7 @@ Public Class Form2
                             ' on the running thread ends FileDel here.
                             If CancelFlag Then
                                 CloseOK = True
-                                Close()
+                                Me.Invoke(New dg(AddressOf Close))
                                 th.Abort()
                             End If
                             WriteFile(hWrite, Buffer(0), 4096, WrittenSize, IntPtr.Zero)
@@ -442,9 +442,10 @@ Public Class Form2
                                 Target = Path.GetFileName(File(FileCount2)) & vbCrLf & vbCrLf
                                 Dim WshShell As Object = CreateObject("WScript.Shell")
                                 mutexObject.Close()
+                                mutexOK = False
                                 WshShell.Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "ディスクに何らかの問題が発生した可能性があります。" & vbCrLf & "このファイル、及び以降のファイルやフォルダの処理を中止して終了します。", 0, "ProDeleter 2", 16)
                                 CloseOK = True
-                                Close()
+                                Me.Invoke(New dg(AddressOf Close))
                                 th.Abort()
                             End If
                             Position += 4096
@@ -481,7 +482,7 @@ Public Class Form2
                         Loop
                         If CancelFlag Then
                             CloseOK = True
-                            Close()
+                            Me.Invoke(New dg(AddressOf Close))
                             th.Abort()
                         End If
                         ' Writes the rest left by the block loop. It cannot exceed 4096 bytes, so
@@ -508,7 +509,7 @@ Public Class Form2
                 ' not have been seen inside the block loop.
                 If CancelFlag Then
                     CloseOK = True
-                    Close()
+                    Me.Invoke(New dg(AddressOf Close))
                     th.Abort()
                 End If
 
@@ -527,13 +528,13 @@ Public Class Form2
                     Answer = CInt(CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "他のアプリケーションが使用中である可能性があります。", 0, "ProDeleter 2", 306))
                     If Answer = 4 Then
                         MyBase.Show()
-                        Activate()
+                        Me.Invoke(New dg(AddressOf Activate))
                     ElseIf Answer <> -1 Then
                         If Answer = 3 Then
                             UserCancel = True
                         End If
                         MyBase.Show()
-                        Activate()
+                        Me.Invoke(New dg(AddressOf Activate))
                         Dim Node As New TreeNode()
                         Node.Text = FileName
                         ResultForm.TreeView1.Nodes.Add(Node)
@@ -543,7 +544,7 @@ Public Class Form2
                         GoTo NextFile
                     Else
                         MyBase.Show()
-                        Activate()
+                        Me.Invoke(New dg(AddressOf Activate))
                     End If
                 Loop
                 CloseHandle(hWrite)
@@ -578,19 +579,19 @@ Public Class Form2
                         Answer = CInt(CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "他のアプリケーションが使用中である可能性があります。", 0, "ProDeleter 2", 306))
                         If Answer = 4 Then
                             MyBase.Show()
-                            Activate()
+                            Me.Invoke(New dg(AddressOf Activate))
                             Continue Do
                         End If
                         If Answer = -1 Then
                             MyBase.Show()
-                            Activate()
+                            Me.Invoke(New dg(AddressOf Activate))
                             Continue Do
                         End If
                         If Answer = 3 Then
                             UserCancel = True
                         End If
                         MyBase.Show()
-                        Activate()
+                        Me.Invoke(New dg(AddressOf Activate))
                         Dim Node As New TreeNode()
                         Node.Text = FileName
                         ResultForm.TreeView1.Nodes.Add(Node)
@@ -653,19 +654,19 @@ Public Class Form2
                             Answer = CInt(CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "他のアプリケーションが使用中である可能性があります。", 0, "ProDeleter 2", 306))
                             If Answer = 4 Then
                                 MyBase.Show()
-                                Activate()
+                                Me.Invoke(New dg(AddressOf Activate))
                                 Continue Do
                             End If
                             If Answer = -1 Then
                                 MyBase.Show()
-                                Activate()
+                                Me.Invoke(New dg(AddressOf Activate))
                                 Continue Do
                             End If
                             If Answer = 3 Then
                                 UserCancel = True
                             End If
                             MyBase.Show()
-                            Activate()
+                            Me.Invoke(New dg(AddressOf Activate))
                             Dim Node As New TreeNode()
                             Node.Text = FileName
                             ResultForm.TreeView1.Nodes.Add(Node)
@@ -693,19 +694,19 @@ Public Class Form2
                         Answer = CInt(CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "他のアプリケーションが使用中である可能性があります。", 0, "ProDeleter 2", 306))
                         If Answer = 4 Then
                             MyBase.Show()
-                            Activate()
+                            Me.Invoke(New dg(AddressOf Activate))
                             Continue Do
                         End If
                         If Answer = -1 Then
                             MyBase.Show()
-                            Activate()
+                            Me.Invoke(New dg(AddressOf Activate))
                             Continue Do
                         End If
                         If Answer = 3 Then
                             UserCancel = True
                         End If
                         MyBase.Show()
-                        Activate()
+                        Me.Invoke(New dg(AddressOf Activate))
                         Dim Node As New TreeNode()
                         Node.Text = FileName
                         ResultForm.TreeView1.Nodes.Add(Node)
@@ -733,19 +734,19 @@ Public Class Form2
                         Answer = CInt(CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "他のアプリケーションが使用中である可能性があります。", 0, "ProDeleter 2", 306))
                         If Answer = 4 Then
                             MyBase.Show()
-                            Activate()
+                            Me.Invoke(New dg(AddressOf Activate))
                             Continue Do
                         End If
                         If Answer = -1 Then
                             MyBase.Show()
-                            Activate()
+                            Me.Invoke(New dg(AddressOf Activate))
                             Continue Do
                         End If
                         If Answer = 3 Then
                             UserCancel = True
                         End If
                         MyBase.Show()
-                        Activate()
+                        Me.Invoke(New dg(AddressOf Activate))
                         Dim Node As New TreeNode()
                         Node.Text = FileName
                         ResultForm.TreeView1.Nodes.Add(Node)

@@ -40,12 +40,16 @@ Public Class DeletionTests
         IO.File.WriteAllText(Target, New String("x"c, 10000))
         Dim Before As String() = Directory.GetFileSystemEntries("/")
         Dim Listed As New List(Of String), Reported As New List(Of String)
+        ' As under a debugger, a window touched from a thread other than its own throws. Runs with
+        ' popups are left out, as Mono's own modal loop disables the windows of every thread.
+        Control.CheckForIllegalCrossThreadCalls = True
         Try
             Run(Target, Confirm(Listed, "はい"), CloseResult(Reported))
             Assert.Equal({Target}, Listed)
             Assert.Equal({"問題は発生しませんでした。"}, Reported)
             Assert.Equal(Before.Where(Function(Entry) Entry <> Target), Directory.GetFileSystemEntries("/"))
         Finally
+            Control.CheckForIllegalCrossThreadCalls = False
             IO.File.Delete(Target)
         End Try
     End Sub
@@ -78,6 +82,7 @@ Public Class DeletionTests
             Data.SetLength(1L << 30)
         End Using
         Dim Views As New List(Of String)
+        Control.CheckForIllegalCrossThreadCalls = True
         Try
             Run(Target, Confirm(New List(Of String), "はい"),
                 Function(Window)
@@ -92,6 +97,7 @@ Public Class DeletionTests
             Assert.Equal({"285 True 詳細を表示しない", "135 False 詳細を表示する"}, Views)
             Assert.Equal(1L << 30, New FileInfo(Target).Length)
         Finally
+            Control.CheckForIllegalCrossThreadCalls = False
             IO.File.Delete(Target)
         End Try
     End Sub
