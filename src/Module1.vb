@@ -22,7 +22,7 @@ Module Module1
             ' the mutex.
             mutexObject = New Mutex(False, "Global\" & strAppConstName, mutexOK)
         Catch
-            MsgBox("他のアカウントで既に起動しています。", CType(MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, MsgBoxStyle), "ProDeleter 2")
+            MsgBox("他のアカウントで既に起動しています。", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "ProDeleter 2")
             End
         End Try
 
@@ -89,7 +89,7 @@ Module Module1
             ' A zero wait fails at once while another instance holds the mutex.
             If Not mutexObject.WaitOne(0, False) Then
                 mutexObject.Close()
-                MsgBox("既に起動しています。", CType(MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, MsgBoxStyle), "ProDeleter 2")
+                MsgBox("既に起動しています。", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "ProDeleter 2")
                 End
             End If
 
@@ -97,7 +97,7 @@ Module Module1
             "試用の後、有用と判断してご利用になり続ける場合は、" & vbCrLf & _
             "ライセンスをご購入頂き、製品版をご利用ください。" & vbCrLf & vbCrLf & _
             "試用版では各種設定の変更内容は保存されません。" & vbCrLf & _
-            "設定の変更操作を試用される場合はご注意ください。", CType(MsgBoxStyle.Information + MsgBoxStyle.OkOnly, MsgBoxStyle), "ProDeleter 2 試用版")
+            "設定の変更操作を試用される場合はご注意ください。", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "ProDeleter 2 試用版")
 
             If InputBox("このまま「OK」をクリックすると試用版を起動します。" & vbCrLf & _
                 "ご購入頂く際は、このPC専用のライセンスキーを" & vbCrLf & _
@@ -114,13 +114,11 @@ Module Module1
                 mutexObject.Close()
                 Dim hWndForm As IntPtr = FindWindow(vbNullString, "ProDeleter 2 試用版  処理進捗状況")
                 If hWndForm.Equals(IntPtr.Zero) Then
-                    MsgBox("既に起動しています。", CType(MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, MsgBoxStyle), "ProDeleter 2")
+                    MsgBox("既に起動しています。", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "ProDeleter 2")
                     End
                 End If
 
-                Dim WshShell = CreateObject("WScript.Shell")
-                Dim intWait As Integer = 0
-                WshShell.Popup("現在の設定では、処理中の追加指定はできません。", intWait, "ProDeleter 2", vbOKOnly + vbExclamation)
+                CreateObject("WScript.Shell").Popup("現在の設定では、処理中の追加指定はできません。", 0, "ProDeleter 2", vbOKOnly + vbExclamation)
                 End
             End If
 
@@ -129,7 +127,7 @@ Module Module1
             "試用の後、有用と判断してご利用になり続ける場合は、" & vbCrLf & _
             "ライセンスをご購入頂き、製品版をご利用ください。" & vbCrLf & vbCrLf & _
             "試用版では各種設定の変更内容は保存されません。" & vbCrLf & _
-            "設定の変更操作を試用される場合はご注意ください。", CType(MsgBoxStyle.Information + MsgBoxStyle.OkOnly, MsgBoxStyle), "ProDeleter 2 試用版")
+            "設定の変更操作を試用される場合はご注意ください。", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "ProDeleter 2 試用版")
 
             If InputBox("このまま「OK」をクリックすると試用版を起動します。" & vbCrLf & _
                 "ご購入頂く際は、このPC専用のライセンスキーを" & vbCrLf & _
@@ -140,7 +138,7 @@ Module Module1
             ' A bare root such as "C:\", alone or followed by more paths, is rejected.
             If FilePath.Length = 3 Or (Mid(FilePath, 4, 1) = " ") Then
                 mutexObject.Close()
-                MsgBox("ドライブを指定することはできません。", CType(MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, MsgBoxStyle), "ProDeleter 2") : End
+                MsgBox("ドライブを指定することはできません。", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "ProDeleter 2") : End
             End If
             Dim intLeft As Integer = 1
             Dim intInstr As Integer = 4
@@ -161,20 +159,20 @@ Module Module1
                     File(FileCount1) = Mid(FilePath, intLeft, intInstr - intLeft - 1)
                 End If
 
-                Dim LastMeisign As String = File(FileCount1).Substring(File(FileCount1).Length - 1)
+                Dim LastCharacter As String = File(FileCount1).Substring(File(FileCount1).Length - 1)
 
                 ' Only a trailing full-width space is checked, once per piece.
-                If LastMeisign = "　" Then
+                If LastCharacter = "　" Then
                     mutexObject.Close()
-                    MsgBox("名前の末尾が空白のファイルやフォルダは処理できません。", CType(MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, MsgBoxStyle), "ProDeleter 2") : End
+                    MsgBox("名前の末尾が空白のファイルやフォルダは処理できません。", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "ProDeleter 2") : End
                 End If
 
                 If Directory.Exists(File(FileCount1)) Then
                     mutexObject.Close()
-                    MsgBox("現在の設定では、フォルダを指定することはできません。", CType(MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, MsgBoxStyle), "ProDeleter 2") : End
+                    MsgBox("現在の設定では、フォルダを指定することはできません。", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "ProDeleter 2") : End
                 ElseIf FileCount1 > 5 Then
                     mutexObject.Close()
-                    MsgBox("現在の設定では、同時に指定可能なファイルは 5個までです。", CType(MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, MsgBoxStyle), "ProDeleter 2") : End
+                    MsgBox("現在の設定では、同時に指定可能なファイルは 5個までです。", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "ProDeleter 2") : End
                 End If
                 If intInstr = -1 Then Exit Do
                 intInstr += 2
