@@ -178,10 +178,10 @@ Public Class Form2
                 Node.Nodes.Add("指定されたファイルが存在しません。")
                 Node.Nodes(0).NodeFont = New Font("MS UI Gothic", 9, FontStyle.Regular)
                 Node.Expand()
-                ' Style 49 shows OK/Cancel with a warning icon. OK (1) or timeout (-1) continues;
-                ' Cancel turns every remaining file into a "cancelled" entry.
-                Answer = CInt(CreateObject("WScript.Shell").Popup(Target & "指定されたファイルが存在しません。" & vbCrLf & "このファイルを処理せずに続行します。", 0, "ProDeleter 2", 49))
-                If Not (Answer = 1) And Not (Answer = -1) Then
+                ' OK or timeout (-1) continues; Cancel turns every remaining file into a "cancelled"
+                ' entry.
+                Answer = CreateObject("WScript.Shell").Popup(Target & "指定されたファイルが存在しません。" & vbCrLf & "このファイルを処理せずに続行します。", 0, "ProDeleter 2", vbOKCancel + vbExclamation)
+                If Not (Answer = vbOK) And Not (Answer = -1) Then
                     UserCancel = True
                 End If
                 MyBase.Show()
@@ -210,11 +210,10 @@ Public Class Form2
                     Catch ex As Exception
                         Me.Hide()
                         Target = Path.GetFileName(File(FileCount2)) & vbCrLf & vbCrLf
-                        ' Style 306 shows Abort/Retry/Ignore with the second button as default.
-                        ' Retry (4) and timeout (-1) try again, Abort (3) also cancels all
-                        ' remaining files, and Ignore records the failure and skips this file.
-                        Answer = CInt(CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "書き込みに必要なアクセス許可がありません。", 0, "ProDeleter 2", 306))
-                        If Answer = 4 Then
+                        ' Retry and timeout (-1) try again, Abort also cancels all remaining files,
+                        ' and Ignore records the failure and skips this file.
+                        Answer = CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "書き込みに必要なアクセス許可がありません。", 0, "ProDeleter 2", vbAbortRetryIgnore + vbExclamation + vbDefaultButton2)
+                        If Answer = vbRetry Then
                             MyBase.Show()
                             Me.Invoke(New dg(AddressOf Activate))
                             Continue Do
@@ -224,7 +223,7 @@ Public Class Form2
                             Me.Invoke(New dg(AddressOf Activate))
                             Continue Do
                         End If
-                        If Answer = 3 Then
+                        If Answer = vbAbort Then
                             UserCancel = True
                         End If
                         MyBase.Show()
@@ -244,12 +243,12 @@ Public Class Form2
                     End If
                     Me.Hide()
                     Target = Path.GetFileName(File(FileCount2)) & vbCrLf & vbCrLf
-                    Answer = CInt(CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "他のアプリケーションが使用中である可能性があります。", 0, "ProDeleter 2", 306))
-                    If Answer = 4 Then
+                    Answer = CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "他のアプリケーションが使用中である可能性があります。", 0, "ProDeleter 2", vbAbortRetryIgnore + vbExclamation + vbDefaultButton2)
+                    If Answer = vbRetry Then
                         MyBase.Show()
                         Me.Invoke(New dg(AddressOf Activate))
                     ElseIf Answer <> -1 Then
-                        If Answer = 3 Then
+                        If Answer = vbAbort Then
                             UserCancel = True
                         End If
                         MyBase.Show()
@@ -336,8 +335,8 @@ Public Class Form2
                         Catch ex As Exception
                             Me.Hide()
                             Target = Path.GetFileName(File(FileCount2)) & vbCrLf & vbCrLf
-                            Answer = CInt(CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "ドライブが書き込み禁止です。", 0, "ProDeleter 2", 306))
-                            If Answer = 4 Then
+                            Answer = CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "ドライブが書き込み禁止です。", 0, "ProDeleter 2", vbAbortRetryIgnore + vbExclamation + vbDefaultButton2)
+                            If Answer = vbRetry Then
                                 MyBase.Show()
                                 Me.Invoke(New dg(AddressOf Activate))
                                 Continue Do
@@ -347,7 +346,7 @@ Public Class Form2
                                 Me.Invoke(New dg(AddressOf Activate))
                                 Continue Do
                             End If
-                            If Answer = 3 Then
+                            If Answer = vbAbort Then
                                 UserCancel = True
                             End If
                             MyBase.Show()
@@ -365,8 +364,8 @@ Public Class Form2
                         End If
                         Me.Hide()
                         Target = Path.GetFileName(File(FileCount2)) & vbCrLf & vbCrLf
-                        Answer = CInt(CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "他のアプリケーションが使用中である可能性があります。", 0, "ProDeleter 2", 306))
-                        If Answer = 4 Then
+                        Answer = CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "他のアプリケーションが使用中である可能性があります。", 0, "ProDeleter 2", vbAbortRetryIgnore + vbExclamation + vbDefaultButton2)
+                        If Answer = vbRetry Then
                             MyBase.Show()
                             Me.Invoke(New dg(AddressOf Activate))
                             Continue Do
@@ -376,7 +375,7 @@ Public Class Form2
                             Me.Invoke(New dg(AddressOf Activate))
                             Continue Do
                         End If
-                        If Answer = 3 Then
+                        If Answer = vbAbort Then
                             UserCancel = True
                         End If
                         MyBase.Show()
@@ -414,9 +413,8 @@ Public Class Form2
                         For Index As Integer = 0 To 4095
                             Buffer(Index) = 0
                         Next
-                        Dim Message As String = "0000000000000000...　 Null を書き込み中"
                         Me.Invoke(New dg(Sub()
-                            Label9.Text = Message
+                            Label9.Text = "0000000000000000...　 Null を書き込み中"
                             ProgressBar4.Value = 0
                             Label7.Text = Mid(Label7.Text, 1, Label7.Text.Length - 5) & PassNo & "/" & PassCount & " ）"
                             Label8.Text = "0%"
@@ -440,10 +438,9 @@ Public Class Form2
                             If WrittenSize < 4096 Then
                                 Me.Hide()
                                 Target = Path.GetFileName(File(FileCount2)) & vbCrLf & vbCrLf
-                                Dim WshShell As Object = CreateObject("WScript.Shell")
                                 mutexObject.Close()
                                 mutexOK = False
-                                WshShell.Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "ディスクに何らかの問題が発生した可能性があります。" & vbCrLf & "このファイル、及び以降のファイルやフォルダの処理を中止して終了します。", 0, "ProDeleter 2", 16)
+                                CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "ディスクに何らかの問題が発生した可能性があります。" & vbCrLf & "このファイル、及び以降のファイルやフォルダの処理を中止して終了します。", 0, "ProDeleter 2", vbCritical)
                                 CloseOK = True
                                 Me.Invoke(New dg(AddressOf Close))
                                 th.Abort()
@@ -525,12 +522,12 @@ Public Class Form2
                     End If
                     Me.Hide()
                     Target = Path.GetFileName(File(FileCount2)) & vbCrLf & vbCrLf
-                    Answer = CInt(CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "他のアプリケーションが使用中である可能性があります。", 0, "ProDeleter 2", 306))
-                    If Answer = 4 Then
+                    Answer = CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "他のアプリケーションが使用中である可能性があります。", 0, "ProDeleter 2", vbAbortRetryIgnore + vbExclamation + vbDefaultButton2)
+                    If Answer = vbRetry Then
                         MyBase.Show()
                         Me.Invoke(New dg(AddressOf Activate))
                     ElseIf Answer <> -1 Then
-                        If Answer = 3 Then
+                        If Answer = vbAbort Then
                             UserCancel = True
                         End If
                         MyBase.Show()
@@ -576,8 +573,8 @@ Public Class Form2
                     Catch ex As Exception
                         Me.Hide()
                         Target = Path.GetFileName(File(FileCount2)) & vbCrLf & vbCrLf
-                        Answer = CInt(CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "他のアプリケーションが使用中である可能性があります。", 0, "ProDeleter 2", 306))
-                        If Answer = 4 Then
+                        Answer = CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "他のアプリケーションが使用中である可能性があります。", 0, "ProDeleter 2", vbAbortRetryIgnore + vbExclamation + vbDefaultButton2)
+                        If Answer = vbRetry Then
                             MyBase.Show()
                             Me.Invoke(New dg(AddressOf Activate))
                             Continue Do
@@ -587,7 +584,7 @@ Public Class Form2
                             Me.Invoke(New dg(AddressOf Activate))
                             Continue Do
                         End If
-                        If Answer = 3 Then
+                        If Answer = vbAbort Then
                             UserCancel = True
                         End If
                         MyBase.Show()
@@ -651,8 +648,8 @@ Public Class Form2
                         Catch ex As Exception
                             Me.Hide()
                             Target = Path.GetFileName(File(FileCount2)) & vbCrLf & vbCrLf
-                            Answer = CInt(CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "他のアプリケーションが使用中である可能性があります。", 0, "ProDeleter 2", 306))
-                            If Answer = 4 Then
+                            Answer = CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "他のアプリケーションが使用中である可能性があります。", 0, "ProDeleter 2", vbAbortRetryIgnore + vbExclamation + vbDefaultButton2)
+                            If Answer = vbRetry Then
                                 MyBase.Show()
                                 Me.Invoke(New dg(AddressOf Activate))
                                 Continue Do
@@ -662,7 +659,7 @@ Public Class Form2
                                 Me.Invoke(New dg(AddressOf Activate))
                                 Continue Do
                             End If
-                            If Answer = 3 Then
+                            If Answer = vbAbort Then
                                 UserCancel = True
                             End If
                             MyBase.Show()
@@ -691,8 +688,8 @@ Public Class Form2
                     Catch ex As Exception
                         Me.Hide()
                         Target = Path.GetFileName(File(FileCount2)) & vbCrLf & vbCrLf
-                        Answer = CInt(CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "他のアプリケーションが使用中である可能性があります。", 0, "ProDeleter 2", 306))
-                        If Answer = 4 Then
+                        Answer = CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "他のアプリケーションが使用中である可能性があります。", 0, "ProDeleter 2", vbAbortRetryIgnore + vbExclamation + vbDefaultButton2)
+                        If Answer = vbRetry Then
                             MyBase.Show()
                             Me.Invoke(New dg(AddressOf Activate))
                             Continue Do
@@ -702,7 +699,7 @@ Public Class Form2
                             Me.Invoke(New dg(AddressOf Activate))
                             Continue Do
                         End If
-                        If Answer = 3 Then
+                        If Answer = vbAbort Then
                             UserCancel = True
                         End If
                         MyBase.Show()
@@ -731,8 +728,8 @@ Public Class Form2
                     Catch ex As Exception
                         Me.Hide()
                         Target = Path.GetFileName(File(FileCount2)) & vbCrLf & vbCrLf
-                        Answer = CInt(CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "他のアプリケーションが使用中である可能性があります。", 0, "ProDeleter 2", 306))
-                        If Answer = 4 Then
+                        Answer = CreateObject("WScript.Shell").Popup(Target & "ファイルへのアクセスに失敗しました。" & vbCrLf & "他のアプリケーションが使用中である可能性があります。", 0, "ProDeleter 2", vbAbortRetryIgnore + vbExclamation + vbDefaultButton2)
+                        If Answer = vbRetry Then
                             MyBase.Show()
                             Me.Invoke(New dg(AddressOf Activate))
                             Continue Do
@@ -742,7 +739,7 @@ Public Class Form2
                             Me.Invoke(New dg(AddressOf Activate))
                             Continue Do
                         End If
-                        If Answer = 3 Then
+                        If Answer = vbAbort Then
                             UserCancel = True
                         End If
                         MyBase.Show()
